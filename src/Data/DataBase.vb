@@ -1,0 +1,170 @@
+Option Compare Text
+#Region " ClassHeader "
+Option Explicit On
+Option Strict On
+
+#End Region
+
+#Region " Imports "
+Imports System
+Imports System.Data
+Imports System.Data.OleDb
+
+#End Region
+
+
+Namespace Data
+    ''' <summary>
+    ''' Wraps one OLE DB connection, a shared DataSet and a reusable adapter. Errors are shown in
+    ''' message boxes rather than thrown, so callers continue after a failure.
+    ''' </summary>
+    Public Class DataBase
+
+
+#Region " Members "
+        Private Connection As New OleDb.OleDbConnection
+        Public DataSet As New DataSet
+        ''' <summary>
+        ''' The empty command text is replaced by each Fill before the adapter is used.
+        ''' </summary>
+        Private Adapter As New OleDb.OleDbDataAdapter("", Connection)
+
+#End Region
+
+#Region " Properties "
+
+        Public Property ConnectionString() As String
+            Get
+                Return Connection.ConnectionString
+            End Get
+            Set(ByVal Value As String)
+                Connection.ConnectionString = Value
+            End Set
+        End Property
+
+#End Region
+
+
+#Region " Construstors "
+        ''' <summary>
+        ''' The connection is opened here. If opening fails, a message is shown and the object still
+        ''' exists with a closed connection.
+        ''' </summary>
+        Public Sub New(ByVal FN As String)
+            ConnectionString = CreateOLEDBConnectionString(FN)
+            OpenConnection()
+        End Sub
+
+#End Region
+
+#Region " Public Methods "
+        Public Sub CloseConnection()
+            Connection.Close()
+
+        End Sub
+        Public Sub OpenConnection()
+            Try
+                Connection.Open()
+            Catch Ex As OleDb.OleDbException
+                Beep()
+                MsgBox(Ex.ToString, MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "OLEDB Error")
+            Catch ex As Exception
+                Beep()
+                MsgBox(ex.ToString)
+            End Try
+        End Sub
+        Public Sub Fill(ByVal CMD As String, ByVal TableNme As String)
+            Try
+                ' The old table is removed first, because Fill into an existing table would add
+                ' rows to it. If the query then fails, the table stays removed, so a caller
+                ' reading it next gets Nothing.
+                If DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Remove(TableNme)
+                Adapter.SelectCommand.CommandText = CMD
+                Adapter.Fill(DataSet, TableNme)
+            Catch Ex As Exception
+                MsgBox(Ex.ToString)
+            End Try
+        End Sub
+        Public Sub Fill(ByVal CMD As String, ByVal TableNme As String, ByVal ParamArray Values() As Object)
+            Try
+                If DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Remove(TableNme)
+                Dim SelectCommand As New OleDbCommand(CMD, Connection)
+                For Each Value As Object In Values
+                    ' Nothing is sent as an empty string. OLE DB ignores the "?" names and binds
+                    ' values by order.
+                    SelectCommand.Parameters.AddWithValue("?", If(Value, String.Empty))
+                Next
+                ' A separate adapter leaves the shared Adapter's command text unchanged.
+                Dim ParamAdapter As New OleDbDataAdapter(SelectCommand)
+                ParamAdapter.Fill(DataSet, TableNme)
+            Catch Ex As Exception
+                MsgBox(Ex.ToString)
+            End Try
+        End Sub
+        Public Sub Fill(ByVal TableNme As String)
+            Try
+                ' TableNme serves both as the SQL table name and as the DataSet key.
+                Adapter.SelectCommand.CommandText = "Select * From " & TableNme
+                If DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Remove(TableNme)
+                Adapter.Fill(DataSet, TableNme)
+            Catch Ex As Exception
+                MsgBox(Ex.ToString)
+            End Try
+        End Sub
+        Public Sub ExecuteNonQuery(ByVal SQL As String)
+            Try
+                Dim OleDbCommand As New OleDbCommand(SQL, Connection)
+                OleDbCommand.ExecuteNonQuery()
+            Catch Ex As OleDb.OleDbException
+                Beep()
+                MsgBox(Ex.ToString)
+            Catch ex As Exception
+                Beep()
+                MsgBox(ex.ToString)
+            End Try
+        End Sub
+        Public Sub ExecuteNonQuery(ByVal SQL As String, ByVal ParamArray Values() As Object)
+            Try
+                Dim OleDbCommand As New OleDbCommand(SQL, Connection)
+                For Each Value As Object In Values
+                    OleDbCommand.Parameters.AddWithValue("?", If(Value, String.Empty))
+                Next
+                OleDbCommand.ExecuteNonQuery()
+            Catch Ex As OleDb.OleDbException
+                Beep()
+                MsgBox(Ex.ToString)
+            Catch ex As Exception
+                Beep()
+                MsgBox(ex.ToString)
+            End Try
+        End Sub
+        Public Function ConnectionState() As ConnectionState
+            Return Connection.State
+        End Function
+#Region "SQL Functions Done By Me"
+        Private Shared Function CreateOLEDBConnectionString(ByVal DataSource As String) As String
+            Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DataSource
+        End Function
+        Public Sub CreateTable(ByVal TableName As String, ByVal Columns As String)
+            Dim CMD As String = "CREATE TABLE " & TableName & "(" & Columns & ")"
+            MsgBox(CMD)
+        End Sub
+        Public Function GetDataRow(ByVal TableName As String, ByVal Condition As String) As DataRow
+            ' A private DataSet leaves the shared tables untouched. There is no Try here, so
+            ' exceptions reach the caller. Nothing is returned when no row matches.
+            Dim Itable As New DataSet
+            Dim ITableAdapter As New OleDbDataAdapter("SELECT * FROM " & TableName & " WHERE " & Condition, Connection)
+            ITableAdapter.Fill(Itable, TableName)
+            If Itable.Tables(TableName).Rows.Count > 0 Then
+                Return Itable.Tables(TableName).Rows(0)
+            Else
+                Return Nothing
+            End If
+        End Function
+#End Region
+
+#End Region
+
+    End Class
+
+End Namespace

@@ -186,5 +186,28 @@ Module Database_Mod
     Public Sub RenameDisc(ByVal DiscID As Integer, ByVal NewName As String)
         Database.ExecuteNonQuery("update [Disc] set [DiscName] = ? where [ID] = " & DiscID.ToString, NewName)
     End Sub
+    Public Function DiscFolders(ByVal DiscID As Integer) As String()
+        ' In the order they were stored, so a folder comes after the folder that holds it.
+        Database.Fill("select [Path] from [Folder] where [DiscID] = ? ORDER BY [ID]", "Folder", DiscID)
+        Dim Paths(Database.DataSet.Tables("Folder").Rows.Count - 1) As String
+        For x As Integer = 0 To Paths.Length - 1
+            Paths(x) = Database.DataSet.Tables("Folder").Rows(x)(0).ToString
+        Next
+        Return Paths
+    End Function
+    Public Function FolderFiles(ByVal FolderID As Integer) As DataTable
+        Database.Fill("select [FileName],[Size] from [File] where [FolderID] = ? ORDER BY [FileName]", "files", FolderID)
+        Return Database.DataSet.Tables("files")
+    End Function
+    Public Function SearchFiles(ByVal Text As String, ByVal DiscID As Integer, ByVal DiscONLY As Boolean) As DataTable
+        ' File names are stored in lower case. Columns: name, folder ID, size.
+        Dim SQL As String = "select [FileName],[FolderID],[Size] from [File] where [FileName] like ?"
+        If DiscONLY Then
+            Database.Fill(SQL & " and [DiscID] = ?", "files", "%" & Text.ToLower & "%", DiscID)
+        Else
+            Database.Fill(SQL, "files", "%" & Text.ToLower & "%")
+        End If
+        Return Database.DataSet.Tables("files")
+    End Function
 #End Region
 End Module

@@ -9,7 +9,7 @@ Public Class DiscTableTests
     Public Sub ListsEveryDiscWithItsCategoryAndIcon()
         AddCategory("Games")
         Dim Doom As Integer = AddDisc("Doom", "DOOM", 0, Val(GetIdOfCategory("Games")), 1, 2, 2007, 100, "")
-        Dim Film As Integer = AddDisc("Film", "FILM", 5, 0, 1, 2, 2007, 100, "")
+        Dim Film As Integer = AddDisc("Film", "FILM", 4, 0, 1, 2, 2007, 100, "")
         Dim Table As DiscTable = ShownTable()
         Assert.That(ListedNames(Table), [Is].EqualTo({"Doom" & vbLf & "[Games]", "Film" & vbLf & "[0]"}))
         Assert.That(Table.DiscNumbers, [Is].EqualTo({Doom, Film}))

@@ -69,10 +69,11 @@ Module Database_Mod
                                  "0,0,'" & _
                                  Size.ToString & "'," & _
                                  "?)"
-        Database.ExecuteNonQuery(SQL, Name, Label, FormatedDecription)
-        Database.Fill("Disc")
-        ' The new disc's ID is taken from the first column of the last row that Select * returns
-        ' for the whole Disc table.
+        ' A failed insert gives 0, so nothing is stored under another disc's ID.
+        If Database.ExecuteNonQuery(SQL, Name, Label, FormatedDecription) = 0 Then Return 0
+        ' ORDER BY [ID] makes the last row the highest disc ID, which is returned as the new disc's
+        ' ID.
+        Database.Fill("select [ID] from [Disc] ORDER BY [ID]", "Disc")
         Return Val(Database.DataSet.Tables("Disc").Rows(Database.DataSet.Tables("Disc").Rows.Count - 1)(0).ToString)
     End Function
     Public Function AddFolder(ByVal DiscID As Integer, ByVal Path As String) As Integer

@@ -43,6 +43,7 @@ Public Class DiscAdding
         Next
         Dim ID As Integer = AddDisc(TextBox1.Text, TextBox2.Text, ComboBox1.SelectedIndex, Category, _
                                    Today.Day, Today.Month, Today.Year, Size, String.Join(vbCrLf, TextBox3.Lines))
+        If ID = 0 Then Exit Sub
         AddFolders(ID, Root, "\")
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub

@@ -245,6 +245,7 @@ Public Class DiscTable
         Dim NewName As String
         Dim OldName As String = DiscName(id)
         NewName = InputBox("Write the new Disc Name", "EasyDisc " & Main1.Version.ToString, OldName)
+        If NewName = "" Then Exit Sub
         RenameDisc(id, NewName)
         RefreshViews()
     End Sub

@@ -63,12 +63,13 @@ Public Class DataTests
     End Sub
 
     <Test>
-    Public Sub FailedQueryIsShownAndLeavesNoTable()
+    Public Sub FailedQueryIsShownAndLeavesAnEmptyTable()
         Dim Db As New Data.DataBase("easypc2007.mdb")
+        Db.ExecuteNonQuery("insert into [Category]([CategoryName]) values('Games')")
         Db.Fill("Category")
         Answer("OK")
         Db.Fill("select * from [NoSuchTable]", "Category")
-        Assert.That(Db.DataSet.Tables.Contains("Category"), [Is].False)
+        Assert.That(Db.DataSet.Tables("Category").Rows.Count, [Is].EqualTo(0))
     End Sub
 
     <Test>

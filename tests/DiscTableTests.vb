@@ -50,6 +50,11 @@ Public Class DiscTableTests
         Answer("OK", "New Name")
         Table.MenuItem2.PerformClick()
         Assert.That(ListedNames(Table), [Is].EqualTo({"New Name" & vbLf & "[0]"}))
+        ' Cancel gives an empty text, which keeps the old name.
+        Table.ListView1.Items(0).Selected = True
+        Answer("Cancel")
+        Table.MenuItem2.PerformClick()
+        Assert.That(ListedNames(Table), [Is].EqualTo({"New Name" & vbLf & "[0]"}))
         Table.Close()
     End Sub
 

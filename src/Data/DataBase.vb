@@ -76,13 +76,13 @@ Namespace Data
         Public Sub Fill(ByVal CMD As String, ByVal TableNme As String)
             Try
                 ' The old table is removed first, because Fill into an existing table would add
-                ' rows to it. If the query then fails, the table stays removed, so a caller
-                ' reading it next gets Nothing.
+                ' rows to it. If the query then fails, an empty table takes its place.
                 If DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Remove(TableNme)
                 Adapter.SelectCommand.CommandText = CMD
                 Adapter.Fill(DataSet, TableNme)
             Catch Ex As Exception
                 MsgBox(Ex.ToString)
+                If Not DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Add(TableNme)
             End Try
         End Sub
         Public Sub Fill(ByVal CMD As String, ByVal TableNme As String, ByVal ParamArray Values() As Object)
@@ -99,6 +99,7 @@ Namespace Data
                 ParamAdapter.Fill(DataSet, TableNme)
             Catch Ex As Exception
                 MsgBox(Ex.ToString)
+                If Not DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Add(TableNme)
             End Try
         End Sub
         Public Sub Fill(ByVal TableNme As String)
@@ -109,6 +110,7 @@ Namespace Data
                 Adapter.Fill(DataSet, TableNme)
             Catch Ex As Exception
                 MsgBox(Ex.ToString)
+                If Not DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Add(TableNme)
             End Try
         End Sub
         Public Sub ExecuteNonQuery(ByVal SQL As String)
@@ -123,13 +125,13 @@ Namespace Data
                 MsgBox(ex.ToString)
             End Try
         End Sub
-        Public Sub ExecuteNonQuery(ByVal SQL As String, ByVal ParamArray Values() As Object)
+        Public Function ExecuteNonQuery(ByVal SQL As String, ByVal ParamArray Values() As Object) As Integer
             Try
                 Dim OleDbCommand As New OleDbCommand(SQL, Connection)
                 For Each Value As Object In Values
                     OleDbCommand.Parameters.AddWithValue("?", If(Value, String.Empty))
                 Next
-                OleDbCommand.ExecuteNonQuery()
+                Return OleDbCommand.ExecuteNonQuery()
             Catch Ex As OleDb.OleDbException
                 Beep()
                 MsgBox(Ex.ToString)
@@ -137,7 +139,7 @@ Namespace Data
                 Beep()
                 MsgBox(ex.ToString)
             End Try
-        End Sub
+        End Function
         Public Function ConnectionState() As ConnectionState
             Return Connection.State
         End Function

@@ -45,13 +45,13 @@ Namespace Data
 #End Region
 
 
-#Region " Construstors "
+#Region " Constructors "
         ''' <summary>
         ''' The connection is opened here. If opening fails, a message is shown and the object still
         ''' exists with a closed connection.
         ''' </summary>
-        Public Sub New(ByVal FN As String)
-            ConnectionString = CreateOLEDBConnectionString(FN)
+        Public Sub New(ByVal FileName As String)
+            ConnectionString = CreateOLEDBConnectionString(FileName)
             OpenConnection()
         End Sub
 
@@ -73,21 +73,21 @@ Namespace Data
                 MsgBox(ex.ToString)
             End Try
         End Sub
-        Public Sub Fill(ByVal CMD As String, ByVal TableNme As String)
+        Public Sub Fill(ByVal CMD As String, ByVal TableName As String)
             Try
                 ' The old table is removed first, because Fill into an existing table would add
                 ' rows to it. If the query then fails, an empty table takes its place.
-                If DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Remove(TableNme)
+                If DataSet.Tables.Contains(TableName) Then DataSet.Tables.Remove(TableName)
                 Adapter.SelectCommand.CommandText = CMD
-                Adapter.Fill(DataSet, TableNme)
+                Adapter.Fill(DataSet, TableName)
             Catch Ex As Exception
                 MsgBox(Ex.ToString)
-                If Not DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Add(TableNme)
+                If Not DataSet.Tables.Contains(TableName) Then DataSet.Tables.Add(TableName)
             End Try
         End Sub
-        Public Sub Fill(ByVal CMD As String, ByVal TableNme As String, ByVal ParamArray Values() As Object)
+        Public Sub Fill(ByVal CMD As String, ByVal TableName As String, ByVal ParamArray Values() As Object)
             Try
-                If DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Remove(TableNme)
+                If DataSet.Tables.Contains(TableName) Then DataSet.Tables.Remove(TableName)
                 Dim SelectCommand As New OleDbCommand(CMD, Connection)
                 For Each Value As Object In Values
                     ' Nothing is sent as an empty string. OLE DB ignores the "?" names and binds
@@ -96,21 +96,21 @@ Namespace Data
                 Next
                 ' A separate adapter leaves the shared Adapter's command text unchanged.
                 Dim ParamAdapter As New OleDbDataAdapter(SelectCommand)
-                ParamAdapter.Fill(DataSet, TableNme)
+                ParamAdapter.Fill(DataSet, TableName)
             Catch Ex As Exception
                 MsgBox(Ex.ToString)
-                If Not DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Add(TableNme)
+                If Not DataSet.Tables.Contains(TableName) Then DataSet.Tables.Add(TableName)
             End Try
         End Sub
-        Public Sub Fill(ByVal TableNme As String)
+        Public Sub Fill(ByVal TableName As String)
             Try
-                ' TableNme serves both as the SQL table name and as the DataSet key.
-                Adapter.SelectCommand.CommandText = "Select * From " & TableNme
-                If DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Remove(TableNme)
-                Adapter.Fill(DataSet, TableNme)
+                ' TableName serves both as the SQL table name and as the DataSet key.
+                Adapter.SelectCommand.CommandText = "Select * From " & TableName
+                If DataSet.Tables.Contains(TableName) Then DataSet.Tables.Remove(TableName)
+                Adapter.Fill(DataSet, TableName)
             Catch Ex As Exception
                 MsgBox(Ex.ToString)
-                If Not DataSet.Tables.Contains(TableNme) Then DataSet.Tables.Add(TableNme)
+                If Not DataSet.Tables.Contains(TableName) Then DataSet.Tables.Add(TableName)
             End Try
         End Sub
         Public Sub ExecuteNonQuery(ByVal SQL As String)
@@ -154,11 +154,11 @@ Namespace Data
         Public Function GetDataRow(ByVal TableName As String, ByVal Condition As String) As DataRow
             ' A private DataSet leaves the shared tables untouched. There is no Try here, so
             ' exceptions reach the caller. Nothing is returned when no row matches.
-            Dim Itable As New DataSet
-            Dim ITableAdapter As New OleDbDataAdapter("SELECT * FROM " & TableName & " WHERE " & Condition, Connection)
-            ITableAdapter.Fill(Itable, TableName)
-            If Itable.Tables(TableName).Rows.Count > 0 Then
-                Return Itable.Tables(TableName).Rows(0)
+            Dim RowDataSet As New DataSet
+            Dim RowAdapter As New OleDbDataAdapter("SELECT * FROM " & TableName & " WHERE " & Condition, Connection)
+            RowAdapter.Fill(RowDataSet, TableName)
+            If RowDataSet.Tables(TableName).Rows.Count > 0 Then
+                Return RowDataSet.Tables(TableName).Rows(0)
             Else
                 Return Nothing
             End If

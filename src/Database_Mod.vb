@@ -25,8 +25,8 @@ Module Database_Mod
         Next
         Return "0"
     End Function
-    Public Function AddCategory(ByVal N As String)
-        Database.ExecuteNonQuery("insert into [Category]([CategoryName]) values(?)", N)
+    Public Function AddCategory(ByVal CategoryName As String)
+        Database.ExecuteNonQuery("insert into [Category]([CategoryName]) values(?)", CategoryName)
     End Function
     Public Function GetIdOfCategory(ByVal Cat As String) As String
         Database.Fill("Category")
@@ -53,9 +53,9 @@ Module Database_Mod
                             ByVal Description As String) As Integer
         ' Line breaks are stored as the two characters \n. DiscDescription turns them back into CR
         ' LF.
-        Dim FormatedDecription As String = Description.Replace(vbCrLf, "\n") ' formating
+        Dim FormattedDescription As String = Description.Replace(vbCrLf, "\n") ' formating
         Dim SQL As String
-        ' OLE DB placeholders are positional, so Name, Label and FormatedDecription must be passed
+        ' OLE DB placeholders are positional, so Name, Label and FormattedDescription must be passed
         ' below in the same order as the three ? marks. Place and PlaceStatus always start at 0,
         ' and Size is written as a quoted literal.
         SQL = "Insert into [Disc]([DiscName],[Label],[Type],[Category],[DateDay],[DateMonth],[DateYear],[Place],[PlaceStatus],[Size],[Description]) Values(" & _
@@ -70,7 +70,7 @@ Module Database_Mod
                                  Size.ToString & "'," & _
                                  "?)"
         ' A failed insert gives 0, so nothing is stored under another disc's ID.
-        If Database.ExecuteNonQuery(SQL, Name, Label, FormatedDecription) = 0 Then Return 0
+        If Database.ExecuteNonQuery(SQL, Name, Label, FormattedDescription) = 0 Then Return 0
         ' ORDER BY [ID] makes the last row the highest disc ID, which is returned as the new disc's
         ' ID.
         Database.Fill("select [ID] from [Disc] ORDER BY [ID]", "Disc")

@@ -47,9 +47,9 @@ Public Class DiscTable
 
         Dim Cats() As String
         Cats = GetCategories()
-        Dim dataloop As String
-        For Each dataloop In Cats
-            ComboBox1.Items.Add("Catalog: " & dataloop.ToString)
+        Dim CategoryName As String
+        For Each CategoryName In Cats
+            ComboBox1.Items.Add("Catalog: " & CategoryName)
         Next
         ' Setting SelectedIndex raises SelectedIndexChanged, which also calls RefreshViews.
         ComboBox1.SelectedIndex = 0
@@ -148,7 +148,6 @@ Public Class DiscTable
                 Database.Fill("select * from [disc] where [Category] = " & IDofCategory, "Disc")
         End Select
 
-        Dim DiscID As Integer
         Dim DiscName As String
         Dim Type As Integer
         Dim Catalog As Integer
@@ -158,7 +157,6 @@ Public Class DiscTable
         For b = 0 To Database.DataSet.Tables("Disc").Rows.Count - 1
             ' Columns are read by position from select *, so column 0 is the ID, 1 the name, 3 the
             ' type and 10 the category. A change in the table's column order breaks this.
-            DiscID = Val(Database.DataSet.Tables("Disc").Rows(b)(0))
             DiscNumbers(b) = Val(Database.DataSet.Tables("Disc").Rows(b)(0).ToString)
             DiscName = Database.DataSet.Tables("Disc").Rows(b)(1).ToString
             Type = Val(Database.DataSet.Tables("Disc").Rows(b)(3))
@@ -200,8 +198,8 @@ Public Class DiscTable
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Indexes 3, 6 and 14 are the underline separators. Picking one leaves the current list
         ' and DiscNumbers in place, since RefreshViews has no case for them.
-        Dim BestIndexOfSeperator() As Integer = {3, 6, 14}
-        If Array.LastIndexOf(BestIndexOfSeperator, ComboBox1.SelectedIndex) = -1 Then
+        Dim SeparatorIndexes() As Integer = {3, 6, 14}
+        If Array.LastIndexOf(SeparatorIndexes, ComboBox1.SelectedIndex) = -1 Then
             RefreshViews()
         End If
     End Sub

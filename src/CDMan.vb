@@ -5,7 +5,7 @@ Public Class CDMan
     Public DiscAddingFrm As DiscAdding
     Public ShareObject As New Share
     Public DiscBrowserObject As New DiscBrowser
-    Public searchwindowobject As New SearchWindow
+    Public SearchWindowObject As New SearchWindow
     Public OptionsForm As New Options
     Public AboutObject As New About
     Public ReadOnly Version As Version = GetType(CDMan).Assembly.GetName().Version

@@ -200,10 +200,10 @@ Module Database_Mod
         Database.Fill("select [FileName],[Size] from [File] where [FolderID] = ? ORDER BY [FileName]", "files", FolderID)
         Return Database.DataSet.Tables("files")
     End Function
-    Public Function SearchFiles(ByVal Text As String, ByVal DiscID As Integer, ByVal DiscONLY As Boolean) As DataTable
+    Public Function SearchFiles(ByVal Text As String, ByVal DiscID As Integer, ByVal DiscOnly As Boolean) As DataTable
         ' File names are stored in lower case. Columns: name, folder ID, size.
         Dim SQL As String = "select [FileName],[FolderID],[Size] from [File] where [FileName] like ?"
-        If DiscONLY Then
+        If DiscOnly Then
             Database.Fill(SQL & " and [DiscID] = ?", "files", "%" & Text.ToLower & "%", DiscID)
         Else
             Database.Fill(SQL, "files", "%" & Text.ToLower & "%")

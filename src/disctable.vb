@@ -275,9 +275,9 @@ Public Class DiscTable
     Private Sub Search_Disc()
         If ListView1.SelectedItems.Count = 0 Then Exit Sub
         Dim DiscID As Integer = DiscNumbers(ListView1.SelectedIndices(0))
-        Main1.searchwindowobject.DiscID = DiscID
-        Main1.searchwindowobject.DiscONLY = True
-        Main1.searchwindowobject.ShowDialog()
+        Main1.SearchWindowObject.DiscID = DiscID
+        Main1.SearchWindowObject.DiscOnly = True
+        Main1.SearchWindowObject.ShowDialog()
     End Sub
 
 #End Region

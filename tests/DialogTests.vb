@@ -101,7 +101,7 @@ Public Class DialogTests
         StoredDisc("Other")
         Dim ID As Integer = StoredDisc("Backup")
         Dim Table As DiscTable = ShownTable()
-        Dim Search As SearchWindow = Main1.searchwindowobject
+        Dim Search As SearchWindow = Main1.SearchWindowObject
         Table.ListView1.Items(1).Selected = True
         WhenShown(Sub(Form)
                       Search.TextBox1.Text = "BIG"
@@ -121,8 +121,8 @@ Public Class DialogTests
     <Test>
     Public Sub SearchWithNoTextListsNothing()
         StoredDisc("Backup")
-        Dim Search As SearchWindow = Main1.searchwindowobject
-        Search.DiscONLY = False
+        Dim Search As SearchWindow = Main1.SearchWindowObject
+        Search.DiscOnly = False
         Search.Show()
         Search.TextBox1.Text = "."
         Search.Button1.PerformClick()
